@@ -1,0 +1,21 @@
+Imports System.Threading
+Module Fehlerbehandlung
+    Public sError As String, Logdatei As String
+    Public Sub Main()
+        ' Must be registered before Application.Run and only catches exceptions raised on the UI
+        ' thread.
+        AddHandler Application.ThreadException, AddressOf GeneralErrorHandler
+        Application.Run(New Mathetester)
+    End Sub
+    Private Sub GeneralErrorHandler(ByVal sender As Object, ByVal e As ThreadExceptionEventArgs)
+        sError = "Unerwarteter Anwendungsfehler: " & Chr(13) & Chr(10) & _
+            e.Exception.Message.ToString() & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
+            "Source: " & e.Exception.StackTrace.ToString() & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
+            "Bitte kontaktieren Sie den Hersteller"
+        MsgBox(sError, MsgBoxStyle.Critical, "Fehler...")
+        Mathetester.LogMessage(sError, Logdatei)
+        ' The program always ends after any unhandled error, once it has been shown and logged.
+        Application.Exit()
+
+    End Sub
+End Module

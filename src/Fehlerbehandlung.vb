@@ -5,7 +5,7 @@ Module Fehlerbehandlung
         ' Must be registered before Application.Run and only catches exceptions raised on the UI
         ' thread.
         AddHandler Application.ThreadException, AddressOf GeneralErrorHandler
-        Application.Run(New Mathetester)
+        Application.Run(Login)
     End Sub
     Private Sub GeneralErrorHandler(ByVal sender As Object, ByVal e As ThreadExceptionEventArgs)
         sError = "Unerwarteter Anwendungsfehler: " & Chr(13) & Chr(10) & _

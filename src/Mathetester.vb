@@ -279,14 +279,14 @@ Public Class Mathetester
                                     If Optionen.rb_Mit_Zeitanzeige.Checked = True Then
                                         lblZeit.Visible = True
                                         lbls.Visible = True
-                                        Optionen.PictureBox2.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "\Icon\Optionen\Zeit_On.png")
+                                        Optionen.PictureBox2.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "/Icon/Optionen/Zeit_On.png")
                                     Else
                                         ' Setting the "Mit" button to False does not tick the
                                         ' other one, so the "ohne" button is set explicitly.
                                         Optionen.rb_ohne_Zeitanzeige.Checked = True
                                         lblZeit.Visible = False
                                         lbls.Visible = False
-                                        Optionen.PictureBox2.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "\Icon\Optionen\Zeit_Off.png")
+                                        Optionen.PictureBox2.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "/Icon/Optionen/Zeit_Off.png")
                                     End If
                                 End If
 
@@ -296,10 +296,10 @@ Public Class Mathetester
                                     Optionen.rb_Mit_Sound.Checked = Aktueller_Attribut_Wert
                                     If Optionen.rb_Mit_Sound.Checked = False Then
                                         Optionen.rb_ohne_Sound.Checked = True
-                                        Optionen.PictureBox1.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "\Icon\Optionen\Audio_Off.png")
+                                        Optionen.PictureBox1.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "/Icon/Optionen/Audio_Off.png")
                                     Else
                                         Optionen.rb_ohne_Sound.Checked = False
-                                        Optionen.PictureBox1.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "\Icon\Optionen\Audio_On.png")
+                                        Optionen.PictureBox1.Image = System.Drawing.Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "/Icon/Optionen/Audio_On.png")
                                     End If
                                 End If
 

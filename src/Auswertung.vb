@@ -54,8 +54,8 @@ Public Class Auswertung
         '                     erster Eintrag und alle 3 passen
         If t.Rows(0).Item(1) = Mathetester.Namen AndAlso t.Rows(0).Item(4) = ProzentRund AndAlso t.Rows(0).Item(5) = Mathetester.lblZeit.Text Then
             LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level.ToString & " auf den 1.Platz gesetzt !", Logdatei)
-            PBPlatz.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Bilder\1Platz.jpg")
-            PBPokal.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Bilder\1Platz.gif")
+            PBPlatz.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Bilder/1Platz.jpg")
+            PBPokal.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Bilder/1Platz.gif")
             Mathetester.Playerfilename = Application.StartupPath + "\Sound\Plazierung.wav"
             Mathetester.Sound()
             Platz = True
@@ -63,8 +63,8 @@ Public Class Auswertung
             '                      2 
         ElseIf t.Rows(1).Item(1) = Mathetester.Namen AndAlso t.Rows(1).Item(4) = ProzentRund AndAlso t.Rows(1).Item(5) = Mathetester.lblZeit.Text Then
             LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level.ToString & " auf den 2.Platz gesetzt !", Logdatei)
-            PBPlatz.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Bilder\2Platz.jpg")
-            PBPokal.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Bilder\2Platz.gif")
+            PBPlatz.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Bilder/2Platz.jpg")
+            PBPokal.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Bilder/2Platz.gif")
             Mathetester.Playerfilename = Application.StartupPath + "\Sound\Plazierung.wav"
             Mathetester.Sound()
             Platz = True
@@ -72,8 +72,8 @@ Public Class Auswertung
             '                    3
         ElseIf t.Rows(2).Item(1) = Mathetester.Namen AndAlso t.Rows(2).Item(4) = ProzentRund AndAlso t.Rows(2).Item(5) = Mathetester.lblZeit.Text Then
             LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level.ToString & " auf den 3.Platz gesetzt !", Logdatei)
-            PBPlatz.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Bilder\3Platz.jpg")
-            PBPokal.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Bilder\3Platz.gif")
+            PBPlatz.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Bilder/3Platz.jpg")
+            PBPokal.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Bilder/3Platz.gif")
             Mathetester.Playerfilename = Application.StartupPath + "\Sound\Plazierung.wav"
             Mathetester.Sound()
             Platz = True
@@ -146,7 +146,7 @@ Public Class Auswertung
         DGV.AllowUserToAddRows = False
 
         If Mathetester.Beschissen Then
-            PBPlatz.Image = Image.FromFile(Application.StartupPath + "\Bilder\Beschiss.jpg")
+            PBPlatz.Image = Image.FromFile(Application.StartupPath + "/Bilder/Beschiss.jpg")
             ' A cheater's picture stays up for 10 s instead of the usual 6 s.
             Timer1.Interval = 10000
         End If
@@ -252,10 +252,10 @@ Public Class Auswertung
     Private Sub Auswertung_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
         Dim Zufall As New Random
-        ' The upper bound of Next is exclusive, so with Gesicht = 5 only pictures 1 to 4 are
-        ' chosen. Activated fires whenever the form regains focus, so the face can change then
-        ' too.
-        Bildnummer = Zufall.Next(1, Mathetester.Gesicht)
-        PBGesicht.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Icon\Gesicht\Gesicht" & Bildnummer.ToString & ".png")
+        ' The upper bound of Next is exclusive, so it is one above Gesicht: with Gesicht = 5 the
+        ' pictures 1 to 5 are chosen. Activated fires whenever the form regains focus, so the face
+        ' can change then too.
+        Bildnummer = Zufall.Next(1, Mathetester.Gesicht + 1)
+        PBGesicht.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Icon/Gesicht/Gesicht" & Bildnummer.ToString & ".png")
     End Sub
 End Class

@@ -118,9 +118,9 @@ Public Class Mathetester
         Gesicht = flb1.Items.Count
 
         Randomize()
-        ' The upper bound of Next is exclusive. With 4 files the number is 1, 2 or 3. An empty
-        ' folder gives Next(1, 0), which throws here, outside any Try.
-        Soundnummer = Zufallszahl.Next(1, SoundStart)
+        ' The upper bound of Next is exclusive, so it is one above the number of files. With 4 files
+        ' the number is 1 to 4. An empty folder gives Next(1, 1), so file 1, which is missing.
+        Soundnummer = Zufallszahl.Next(1, SoundStart + 1)
         Playerfilename = System.Windows.Forms.Application.StartupPath & "\Sound\Start\Start" & Soundnummer & ".wav"
         Sound()
         Me.Text = "Mathetester   ©GarlaTo                                 Es spielt.. +++  " + Namen + "  +++ !!"
@@ -144,7 +144,7 @@ Public Class Mathetester
             End If
 
             Randomize()
-            Soundnummer = Zufallszahl.Next(1, SoundEnde)
+            Soundnummer = Zufallszahl.Next(1, SoundEnde + 1)
             Playerfilename = System.Windows.Forms.Application.StartupPath & "\Sound\Ende\Ende" & Soundnummer & ".wav"
             ' WaitToComplete blocks so the end sound finishes before the form closes.
             If Optionen.rb_Mit_Sound.Checked Then My.Computer.Audio.Play(Playerfilename, AudioPlayMode.WaitToComplete)
@@ -727,7 +727,7 @@ Public Class Mathetester
         lblZahl1.Visible = True
         lblZahl2.Visible = True
         lblRechenzeichen.Visible = True
-        If mnuOptionen.Checked = False Then
+        If Optionen.rb_Mit_Zeitanzeige.Checked Then
             lblZeit.Visible = True
             lbls.Visible = True
         End If
@@ -878,11 +878,12 @@ Public Class Mathetester
         If Prüfung = False Then
             If e.KeyCode = Keys.Enter Then
                 Prüfung = True
-                ' Enter has already put a line break (two characters) into the multiline box by
-                ' the time KeyUp fires, so a length of 2 or less means nothing was typed. For
-                ' example, "7" plus the break is 3 characters and is checked, while the break
-                ' alone is cleared.
-                If tbErgebnis.TextLength <= 2 Then
+                ' Enter has already put a line break into the multiline box by the time KeyUp
+                ' fires: two characters on Windows, one under Mono. A text no longer than the
+                ' break means nothing was typed. For example, "7" plus the break is checked, while
+                ' the break alone is cleared.
+                Dim Umbruch As Integer = tbErgebnis.TextLength - tbErgebnis.Text.TrimEnd(vbCr, vbLf).Length
+                If tbErgebnis.TextLength <= Umbruch Then
                     tbErgebnis.Clear()
                     tbErgebnis.Focus()
                     Prüfung = False
@@ -912,9 +913,9 @@ Public Class Mathetester
                     If ErgebnisRund = EingabeRund Then Richtig = True
                 End If
                 If Richtig = True Then
-                    PictureBox1.Image = Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "\Bilder\Richtig.jpg")
+                    PictureBox1.Image = Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "/Bilder/Richtig.jpg")
                 Else
-                    PictureBox1.Image = Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "\Bilder\Falsch.jpg")
+                    PictureBox1.Image = Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "/Bilder/Falsch.jpg")
                 End If
                 If Not lblRechenzeichen.Text = ":" Then
                     lblFalsch.Text = "niO = " & tbErgebnis.Text
@@ -932,17 +933,17 @@ Public Class Mathetester
                 Dim HoeheIcon As Integer
                 Dim Zufallszahl As New Random
                 If Richtig = True Then
-                    Soundnummer = Zufallszahl.Next(1, SoundRichtig)
+                    Soundnummer = Zufallszahl.Next(1, SoundRichtig + 1)
                     Playerfilename = System.Windows.Forms.Application.StartupPath & "\Sound\Richtig\Richtig" + Soundnummer.ToString + ".wav"
-                    Bildnummer = Zufallszahl.Next(1, BildRichtig)
-                    PictureBox2.Image = Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "\Icon\Richtig\froehlich" + Bildnummer.ToString + ".gif")
+                    Bildnummer = Zufallszahl.Next(1, BildRichtig + 1)
+                    PictureBox2.Image = Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "/Icon/Richtig/froehlich" + Bildnummer.ToString + ".gif")
                     Richtige = Richtige + 1
 
                 Else
-                    Soundnummer = Zufallszahl.Next(1, SoundFalsch)
+                    Soundnummer = Zufallszahl.Next(1, SoundFalsch + 1)
                     Playerfilename = System.Windows.Forms.Application.StartupPath & "\Sound\Falsch\falsch" + Soundnummer.ToString + ".wav"
-                    Bildnummer = Zufallszahl.Next(1, BildFalsch)
-                    PictureBox2.Image = Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "\Icon\Falsch\traurig" + Bildnummer.ToString + ".gif")
+                    Bildnummer = Zufallszahl.Next(1, BildFalsch + 1)
+                    PictureBox2.Image = Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "/Icon/Falsch/traurig" + Bildnummer.ToString + ".gif")
                 End If
 
                 gbRechenarten.Visible = False
@@ -1001,9 +1002,9 @@ Public Class Mathetester
                         End With
                     Else
 
-                        ' Cuts the two line-break characters that Enter left at the end, so the
+                        ' Cuts the line break that Enter left at the end, so the
                         ' list shows only the typed answer.
-                        With Auswertung.LVErgebnis.Items.Add(Strings.Left(tbErgebnis.Text, tbErgebnis.TextLength - 2))
+                        With Auswertung.LVErgebnis.Items.Add(Strings.Left(tbErgebnis.Text, tbErgebnis.TextLength - Umbruch))
                             .ForeColor = Color.Red
                         End With
 

@@ -4,19 +4,6 @@
 Public Class LoginTests
     Private ReadOnly P As New Programm()
 
-    Private Function Anmelden(ByVal Name As String, ByVal Passwort As String, Optional ByVal Wiederholung As String = Nothing) As Login
-        Dim l As Login = Programm.Forms.Login
-        l.Show()
-        l.tbName.Text = Name
-        l.tbPW.Text = Passwort
-        l.btnUebernahme.PerformClick()
-        If Wiederholung IsNot Nothing Then
-            l.tbPWw.Text = Wiederholung
-            l.btnUebernahme.PerformClick()
-        End If
-        Return l
-    End Function
-
     <Fact>
     Public Sub Main_startet_mit_Login()
         Dim Gesehen As Boolean
@@ -38,7 +25,7 @@ Public Class LoginTests
     <Fact>
     Public Sub Neuer_Spieler_wiederholt_sein_Passwort()
         P.Run(Sub()
-                  Dim l = Anmelden("Anna", "geheim")
+                  Dim l = Programm.Anmelden("Anna", "geheim")
                   Assert.True(l.tbPWw.Visible)
                   l.tbPWw.Text = "anders"
                   l.btnUebernahme.PerformClick()
@@ -55,8 +42,8 @@ Public Class LoginTests
     <Fact>
     Public Sub Leerer_Name_oder_leeres_Passwort_wird_abgelehnt()
         P.Run(Sub()
-                  Anmelden("", "geheim")
-                  Anmelden("Anna", "")
+                  Programm.Anmelden("", "geheim")
+                  Programm.Anmelden("Anna", "")
                   Assert.Equal(2, P.Fenster.Count)
                   Assert.Contains("Namen", P.Fenster(0))
                   Assert.Contains("Passwort", P.Fenster(1))
@@ -82,7 +69,7 @@ Public Class LoginTests
                   Assert.Contains(P.Fenster, Function(m) m.Contains("Falsches Passwort"))
                   Assert.False(l.tbPWw.Visible)
                   Assert.False(Programm.Forms.Mathetester.Visible)
-                  Anmelden("Bert", "pw")
+                  Programm.Anmelden("Bert", "pw")
                   Assert.True(Programm.Forms.Mathetester.Visible)
                   Assert.Equal("pw", Programm.Forms.Mathetester.Passwort)
               End Sub)

@@ -30,6 +30,22 @@ Public Class Programm
         End Get
     End Property
 
+    ''' <summary>
+    ''' Logs in through Login, as the player types it.
+    ''' </summary>
+    Public Shared Function Anmelden(ByVal Name As String, ByVal Passwort As String, Optional ByVal Wiederholung As String = Nothing) As Global.Mathetester.Login
+        Dim l As Global.Mathetester.Login = Programm.Forms.Login
+        l.Show()
+        l.tbName.Text = Name
+        l.tbPW.Text = Passwort
+        l.btnUebernahme.PerformClick()
+        If Wiederholung IsNot Nothing Then
+            l.tbPWw.Text = Wiederholung
+            l.btnUebernahme.PerformClick()
+        End If
+        Return l
+    End Function
+
     Public Sub Run(ByVal Schritt As Action)
         Dim Fehler As Exception = Nothing
         Dim t As New Thread(Sub()

@@ -48,23 +48,23 @@ Public Class Optionen
     '                                            Ende                                       
     '____________________________________________________________________________________________
     '                              
-    Private Sub tb_altes_Passwort_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub tb_altes_Passwort_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb_altes_Passwort.KeyUp
         If e.KeyCode = Keys.Enter Then
             tb_neues_Passwort.Focus()
         End If
     End Sub
 
-    Private Sub tb_neues_Passwort_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub tb_neues_Passwort_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb_neues_Passwort.KeyUp
         If e.KeyCode = Keys.Enter Then
             tb_Passwortwiederholung.Focus()
         End If
     End Sub
-    Private Sub tb_Passwortwiederholung_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub tb_Passwortwiederholung_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb_Passwortwiederholung.KeyUp
         If e.KeyCode = Keys.Enter Then
             btn_OK_PW.PerformClick()
         End If
     End Sub
-    Private Sub btn_OK_PW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_OK_PW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_OK_PW.Click
         If Mathetester.Passwort = tb_altes_Passwort.Text Then
             If tb_neues_Passwort.Text = tb_Passwortwiederholung.Text Then
                 PWDB_schreiben()
@@ -81,7 +81,7 @@ Public Class Optionen
         tb_Passwortwiederholung.Text = ""
     End Sub
 
-    Private Sub btn_Abbruch_PW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Abbruch_PW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Abbruch_PW.Click
         tb_altes_Passwort.Text = ""
         tb_neues_Passwort.Text = ""
         tb_Passwortwiederholung.Text = ""
@@ -123,7 +123,14 @@ Public Class Optionen
         PW.ShowDialog()
         If PW.PWOK = True Then
             LogMessage("Logdatei geöffnet", Logdatei)
-            Process.Start(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\EventLog.log")
+            Dim Log As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "/EventLog.log"
+            Try
+                Process.Start(Log)
+            Catch ex As System.ComponentModel.Win32Exception
+                ' Mono finds xdg-open for a data file but does not start it ("Access denied"), so
+                ' the file is handed to xdg-open itself.
+                Process.Start("xdg-open", """" & Log & """")
+            End Try
         End If
     End Sub
 
@@ -172,26 +179,26 @@ Public Class Optionen
 
     Private Sub rb_Mit_Sound_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb_Mit_Sound.Click
         LogMessage("Sound angeschaltet", Logdatei)
-        PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Icon\Optionen\Audio_On.png")
+        PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Icon/Optionen/Audio_On.png")
     End Sub
 
     Private Sub rb_ohne_Sound_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb_ohne_Sound.Click
         LogMessage("Sound abgeschaltet", Logdatei)
-        PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Icon\Optionen\Audio_Off.png")
+        PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Icon/Optionen/Audio_Off.png")
     End Sub
 
     Private Sub rb_Mit_Zeitanzeige_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb_Mit_Zeitanzeige.Click
         Mathetester.lblZeit.Visible = True
         Mathetester.lbls.Visible = True
         LogMessage("Zeitanzeige angeschaltet", Logdatei)
-        PictureBox2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Icon\Optionen\Zeit_On.png")
+        PictureBox2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Icon/Optionen/Zeit_On.png")
     End Sub
 
     Private Sub rb_ohne_Zeitanzeige_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb_ohne_Zeitanzeige.Click
         Mathetester.lblZeit.Visible = False
         Mathetester.lbls.Visible = False
         LogMessage("Zeitanzeige abgeschaltet", Logdatei)
-        PictureBox2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Icon\Optionen\Zeit_Off.png")
+        PictureBox2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Icon/Optionen/Zeit_Off.png")
     End Sub
 
 
@@ -207,7 +214,8 @@ Public Class Optionen
         Label13.Text = My.Application.Info.AssemblyName & " Version: " & My.Application.Info.Version.ToString
         Dim NameUndBenutzer As String = User.Identity.Name
         BenutzerName = NameUndBenutzer.Substring(NameUndBenutzer.IndexOf("\") + 1)
-        RechnerName = NameUndBenutzer.Substring(0, NameUndBenutzer.IndexOf("\"))
+        ' Under Mono the name has no "MACHINE\" part.
+        RechnerName = If(NameUndBenutzer.Contains("\"), NameUndBenutzer.Substring(0, NameUndBenutzer.IndexOf("\")), My.Computer.Name)
         NameUndBenutzer = Nothing
         Label14.Text = RechnerName
         Label15.Text = BenutzerName
@@ -236,7 +244,7 @@ Public Class Optionen
     End Sub
 
     Private Sub btn_Update_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Update.Click
-        Process.Start(Application.StartupPath & "\Updater.exe")
+        Process.Start(Application.StartupPath & "/Updater.exe")
         LogMessage("Manueller Update gestartet", Logdatei)
         Application.Exit()
     End Sub

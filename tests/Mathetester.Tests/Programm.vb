@@ -65,7 +65,7 @@ Public Class Programm
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        t.Join()
+        If Not t.Join(60000) Then Throw New TimeoutException("Das Programm hängt.")
         If Fehler IsNot Nothing Then Throw New Exception(Fehler.ToString(), Fehler)
     End Sub
 
@@ -73,7 +73,14 @@ Public Class Programm
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.Modal AndAlso f.Visible AndAlso Beantwortet.Add(f) Then
                 Fenster.Add(Text(f))
-                f.DialogResult = Antwort(f)
+                AddHandler f.VisibleChanged, Sub() If Not f.Visible Then Beantwortet.Remove(f)
+                ' Mono does not tick a timer again inside its Tick: a window that the answer opens
+                ' is answered by a timer of its own.
+                Using Innen As New System.Windows.Forms.Timer With {.Interval = 50}
+                    AddHandler Innen.Tick, AddressOf Beantworten
+                    Innen.Start()
+                    f.DialogResult = Antwort(f)
+                End Using
             End If
         Next
     End Sub

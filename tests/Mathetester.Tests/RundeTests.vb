@@ -6,7 +6,7 @@ Public Class RundeTests
     Private Name, Prozent As String
     Private Aufgaben, Zeiten As Integer
     Private Eingaben, Farben As String()
-    Private Platzbild, Pokal As Boolean
+    Private Platzbild, Pokal, Gesicht As Boolean
     Private ReadOnly Smileybreiten As New List(Of Integer)
 
     ''' <summary>
@@ -24,6 +24,8 @@ Public Class RundeTests
                             Farben = a.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.DefaultCellStyle.ForeColor.Name).ToArray()
                             Platzbild = a.PBPlatz.Visible AndAlso a.PBPlatz.Image IsNot Nothing
                             Pokal = a.PBPokal.Visible
+                            Programm.Taste(a, "Activated", EventArgs.Empty)
+                            Gesicht = a.PBGesicht.Image IsNot Nothing
                         End If
                         Return DialogResult.OK
                     End Function
@@ -74,7 +76,7 @@ Public Class RundeTests
         Assert.Equal(10, Zeiten)
         Assert.Equal(Falsche, Eingaben.Where(Function(e) e <> "Richtig"))
         Assert.Equal(5, Eingaben.Count(Function(e) e = "Richtig"))
-        Assert.True(Platzbild AndAlso Pokal)
+        Assert.True(Platzbild AndAlso Pokal AndAlso Gesicht)
         Assert.Equal({"Yellow"}, Farben)
         Dim Zeile = Programm.Forms.Login.TB1TableAdapter.GetDataBy_NamePasswort("Clara").Rows(0)
         Assert.Equal({"Clara", 50.0, "10L+:", "pw"}, {Zeile(1), Zeile(4), Zeile(6), Zeile(7)})

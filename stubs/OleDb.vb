@@ -16,11 +16,9 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbCommand
-        Friend ReadOnly Sqlite As SqliteCommand
         Public ReadOnly Parameters As OleDbParameterCollection
 
         Friend Sub New(ByVal command As SqliteCommand)
-            Sqlite = command
             Parameters = New OleDbParameterCollection(command)
         End Sub
     End Class

@@ -11,7 +11,8 @@ Public Class Login
     Dim r As DataRow
     Dim Gefunden As Boolean
     Dim Neu As Boolean
-    Private Sub Login_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub Login_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+        If Not Visible Then Exit Sub
         Dim n As String = ""
         Gefunden = False
         Neu = False

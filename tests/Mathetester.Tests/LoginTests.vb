@@ -59,7 +59,6 @@ Public Class LoginTests
                   l.TB1TableAdapter.Insert("Bert", "02.12.2026", "11:00:00", "60", "4,5", "10L+", "pw")
                   l.TB1TableAdapter.Insert("Anna", "02.12.2026", "11:00:00", "70", "4,5", "10L+", "xy")
                   l.Show()
-                  Programm.Taste(l, "Activated", EventArgs.Empty)
                   Assert.Equal({"Anna", "Bert"}, l.lbNamen.Items.Cast(Of Object).Select(Function(n) n.ToString()))
                   l.lbNamen.SelectedIndex = 1
                   Programm.Taste(l.lbNamen, "DoubleClick", EventArgs.Empty)

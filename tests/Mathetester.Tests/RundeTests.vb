@@ -212,13 +212,20 @@ Public Class RundeTests
     Public Sub Neuer_Spieler_fuehrt_zum_Login_und_Ende_speichert_die_Einstellungen()
         Dim Einstellungen = Path.Combine(Global.Mathetester.My.MyProject.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "Einstellungen.xml")
         P.Run(Sub()
+                  Programm.Forms.Login.TB1TableAdapter.Insert("Vera", "01.12.2026", "10:00:00", "50", "5", "10L+", "v1")
                   Programm.Anmelden("Max", "pw", "pw")
                   Dim m As Mathetester = Programm.Forms.Mathetester
                   m.mnuNeuerSpieler.PerformClick()
                   Assert.False(m.Visible)
-                  Assert.True(Programm.Forms.Login.Visible)
-                  Assert.Equal("", m.Namen)
-                  Programm.Anmelden("Max", "pw", "pw")
+                  Dim l = Programm.Forms.Login
+                  Assert.True(l.Visible)
+                  Assert.Equal({"Vera"}, l.lbNamen.Items.Cast(Of Object).Select(Function(n) n.ToString()))
+                  Programm.Anmelden("Vera", "zz")
+                  Assert.Contains(P.Fenster, Function(f) f.Contains("Falsches Passwort"))
+                  Assert.False(m.Visible)
+                  Programm.Anmelden("Vera", "v1")
+                  Assert.True(m.Visible)
+                  Assert.Equal({"Vera", "v1"}, {m.Namen, m.Passwort})
                   Programm.Forms.Optionen.rb_ohne_Zeitanzeige.Checked = True
                   File.Delete(Einstellungen)
                   m.mnuEnde.PerformClick()

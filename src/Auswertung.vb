@@ -38,12 +38,12 @@ Public Class Auswertung
         t = Login.TB1TableAdapter.GetDataByAlles_Sortiert_TYP(Mathetester.Level.ToString)
 
         '   letzten Listeneintrag überschreiben, sofern die Liste bereits 10 Einträge enthält
-        If t.Rows.Count >= 11 Then
+        If t.Rows.Count >= 11 And Not Mathetester.Beschissen Then
             ' Only one row is removed per run, so the list stays at ten only if it held at most
             ' ten before this insert. The row at index 10 is the eleventh and weakest after
-            ' sorting.
+            ' sorting. A cheater pushes no one out, as the cheater's entries are deleted below.
             t.Rows(10).Delete()
-            LogMessage("wurde " & Mathetester.Namen & " aus der Liste " & Mathetester.Level.ToString & " verdrängt !", Logdatei)
+            LogMessage("wurde " & t.Rows(10)(1, DataRowVersion.Original) & " aus der Liste " & Mathetester.Level.ToString & " verdrängt !", Logdatei)
         End If
 
         ' Writes the deletion to the database. Below, the new entry's place is found by matching

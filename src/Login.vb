@@ -123,11 +123,6 @@ Public Class Login
             Next
 
         End If
-        If Not Gefunden Then
-            If "ADMIN_PASSWORD_PLACEHOLDER" = Mathetester.Passwort Then
-                Gefunden = True
-            End If
-        End If
         If Gefunden Or Neu Then
             tbName.Clear()
             tbPW.Clear()

@@ -881,9 +881,9 @@ Public Class Mathetester
                 ' Enter has already put a line break into the multiline box by the time KeyUp
                 ' fires: two characters on Windows, one under Mono. A text no longer than the
                 ' break means nothing was typed. For example, "7" plus the break is checked, while
-                ' the break alone is cleared.
+                ' the break alone is cleared, and so is a text that is no number, such as "-".
                 Dim Umbruch As Integer = tbErgebnis.TextLength - tbErgebnis.Text.TrimEnd(vbCr, vbLf).Length
-                If tbErgebnis.TextLength <= Umbruch Then
+                If tbErgebnis.TextLength <= Umbruch OrElse Not IsNumeric(tbErgebnis.Text) Then
                     tbErgebnis.Clear()
                     tbErgebnis.Focus()
                     Prüfung = False
@@ -912,6 +912,7 @@ Public Class Mathetester
                     EingabeRund = CDbl(Math.Round(CDbl(tbErgebnis.Text), 1))
                     If ErgebnisRund = EingabeRund Then Richtig = True
                 End If
+                If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
                 If Richtig = True Then
                     PictureBox1.Image = Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "/Bilder/Richtig.jpg")
                 Else
@@ -932,6 +933,7 @@ Public Class Mathetester
                 Dim BreiteIcon As Integer
                 Dim HoeheIcon As Integer
                 Dim Zufallszahl As New Random
+                Dim Altes As Image = PictureBox2.Image
                 If Richtig = True Then
                     Soundnummer = Zufallszahl.Next(1, SoundRichtig + 1)
                     Playerfilename = System.Windows.Forms.Application.StartupPath & "\Sound\Richtig\Richtig" + Soundnummer.ToString + ".wav"
@@ -945,6 +947,8 @@ Public Class Mathetester
                     Bildnummer = Zufallszahl.Next(1, BildFalsch + 1)
                     PictureBox2.Image = Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "/Icon/Falsch/traurig" + Bildnummer.ToString + ".gif")
                 End If
+                ' The last answer's face is let go once the new one stands, as it may still be animated.
+                If Altes IsNot Nothing Then Altes.Dispose()
 
                 gbRechenarten.Visible = False
                 gbSchwirigkeit.Visible = False

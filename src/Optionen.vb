@@ -20,12 +20,12 @@ Public Class Optionen
     '____________________________________________________________________________________________
     '                                                                                           
     Sub PWDB_schreiben()
-        Mathetester.Passwort = tb_Passwortwiederholung.Text
         Try
             Dim i As Integer
             i = 0
             dad = New OleDb.OleDbDataAdapter("Select ID,Passwort from TB1 WHERE Name = ?", Login.con)
             dad.SelectCommand.Parameters.AddWithValue("?", If(Mathetester.Namen, ""))
+            ds.Clear()
             dad.Fill(ds, "PW")
             t = ds.Tables(0)
             Dim cb = New OleDb.OleDbCommandBuilder(dad)
@@ -34,6 +34,7 @@ Public Class Optionen
                     t.Rows(i)(1) = tb_Passwortwiederholung.Text
                 Next
                 dad.Update(ds, "PW")
+                Mathetester.Passwort = tb_Passwortwiederholung.Text
                 MsgBox("Neues Passwort übernommen !")
                 LogMessage("Neues Passwort übernommen", Logdatei)
             Else
@@ -179,11 +180,13 @@ Public Class Optionen
 
     Private Sub rb_Mit_Sound_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb_Mit_Sound.Click
         LogMessage("Sound angeschaltet", Logdatei)
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Icon/Optionen/Audio_On.png")
     End Sub
 
     Private Sub rb_ohne_Sound_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb_ohne_Sound.Click
         LogMessage("Sound abgeschaltet", Logdatei)
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Icon/Optionen/Audio_Off.png")
     End Sub
 
@@ -191,6 +194,7 @@ Public Class Optionen
         Mathetester.lblZeit.Visible = True
         Mathetester.lbls.Visible = True
         LogMessage("Zeitanzeige angeschaltet", Logdatei)
+        If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
         PictureBox2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Icon/Optionen/Zeit_On.png")
     End Sub
 
@@ -198,6 +202,7 @@ Public Class Optionen
         Mathetester.lblZeit.Visible = False
         Mathetester.lbls.Visible = False
         LogMessage("Zeitanzeige abgeschaltet", Logdatei)
+        If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
         PictureBox2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Icon/Optionen/Zeit_Off.png")
     End Sub
 

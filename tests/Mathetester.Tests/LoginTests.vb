@@ -65,7 +65,8 @@ Public Class LoginTests
                   Assert.Equal("Bert", l.tbName.Text)
                   l.tbPW.Text = "falsch"
                   l.btnUebernahme.PerformClick()
-                  Assert.Contains(P.Fenster, Function(m) m.Contains("Falsches Passwort"))
+                  Programm.Anmelden("Bert", "ADMIN_PASSWORD_PLACEHOLDER")
+                  Assert.Equal(2, P.Fenster.Where(Function(m) m.Contains("Falsches Passwort")).Count())
                   Assert.False(l.tbPWw.Visible)
                   Assert.False(Programm.Forms.Mathetester.Visible)
                   Programm.Anmelden("Bert", "pw")

@@ -102,7 +102,7 @@ Public Class RundeTests
     End Sub
 
     <Fact>
-    Public Sub Nur_Ziffern_Komma_Minus_und_Rücktaste_kommen_an_und_leeres_Enter_tut_nichts()
+    Public Sub Nur_Ziffern_Komma_Minus_und_Rücktaste_kommen_an_und_Enter_ohne_Zahl_tut_nichts()
         P.Run(Sub()
                   Programm.Anmelden("Dora", "pw", "pw")
                   Dim m As Mathetester = Programm.Forms.Mathetester
@@ -117,10 +117,12 @@ Public Class RundeTests
                       Programm.Taste(m.tbErgebnis, "KeyPress", e)
                       Assert.True(e.Handled)
                   Next
-                  m.tbErgebnis.Text = vbLf
-                  Programm.Taste(m.tbErgebnis, "KeyUp", New KeyEventArgs(Keys.Enter))
-                  Assert.Equal("", m.tbErgebnis.Text)
-                  Assert.False(m.PictureBox1.Visible)
+                  For Each Eingabe In {"", "-", ",", "5-3"}
+                      m.tbErgebnis.Text = Eingabe & vbLf
+                      Programm.Taste(m.tbErgebnis, "KeyUp", New KeyEventArgs(Keys.Enter))
+                      Assert.Equal("", m.tbErgebnis.Text)
+                      Assert.False(m.PictureBox1.Visible)
+                  Next
                   Assert.Empty(Programm.Forms.Auswertung.LVErgebnis.Items)
               End Sub)
     End Sub
@@ -166,15 +168,19 @@ Public Class RundeTests
     End Sub
 
     <Fact>
-    Public Sub Wer_waehrend_der_Runde_Calc_laufen_hat_verliert_alle_Eintraege()
+    Public Sub Wer_waehrend_der_Runde_Calc_laufen_hat_verliert_alle_Eintraege_und_verdraengt_niemanden()
         Dim Calc = Path.Combine(Path.GetTempPath(), "Calc")
         File.Copy("/bin/sleep", Calc, True)
         Dim Prozess = Process.Start(Calc, "60")
         Try
             P.Run(Sub()
                       Programm.Forms.Login.TB1TableAdapter.Insert("Hans", "01.12.2026", "10:00:00", "90", "5", "10L+", "pw")
+                      For i = 1 To 9
+                          Programm.Forms.Login.TB1TableAdapter.Insert("Ehrlich" & i, "01.12.2026", "10:00:00", "0", "99", "10L+", "x")
+                      Next
                       Runde("Hans", Function(n, r) r.ToString())
                       Assert.Equal(0, Programm.Forms.Login.TB1TableAdapter.GetDataBy_NamePasswort("Hans").Rows.Count)
+                      Assert.Equal(9, Programm.Forms.Login.TB1TableAdapter.GetDataByAlles_Sortiert_TYP("10L+").Rows.Count)
                   End Sub)
         Finally
             Prozess.Kill()

@@ -28,7 +28,7 @@ Public Class Login
         tbName.Focus()
     End Sub
 
-    Private Sub ListBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbNamen.DoubleClick
+    Private Sub lbNamen_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbNamen.DoubleClick
         tbName.Text = lbNamen.Text
         tbPW.Focus()
     End Sub

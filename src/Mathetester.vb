@@ -83,9 +83,9 @@ Public Class Mathetester
 #End Region
 
 #Region "Programmstart FORM Load"
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Mathetester_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim Zufallszahl As New Random
+        Dim Zufall As New Random
         'Vorbereitung auf den Fehler-Handler
         Logdatei = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\EventLog.log"
 
@@ -120,7 +120,7 @@ Public Class Mathetester
         Randomize()
         ' The upper bound of Next is exclusive, so it is one above the number of files. With 4 files
         ' the number is 1 to 4. An empty folder gives Next(1, 1), so file 1, which is missing.
-        Soundnummer = Zufallszahl.Next(1, SoundStart + 1)
+        Soundnummer = Zufall.Next(1, SoundStart + 1)
         Playerfilename = System.Windows.Forms.Application.StartupPath & "\Sound\Start\Start" & Soundnummer & ".wav"
         Sound()
         Me.Text = "Mathetester   ©GarlaTo                                 Es spielt.. +++  " + Namen + "  +++ !!"
@@ -136,7 +136,7 @@ Public Class Mathetester
     End Sub
 
     Private Sub Mathetester_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Dim Zufallszahl As New Random
+        Dim Zufall As New Random
         Try
             If Spielzaehler > 0 Then
                 LogMessage("wurden von' " & Namen & " " & Spielzaehler & " Tests gemacht !!", Logdatei)
@@ -144,7 +144,7 @@ Public Class Mathetester
             End If
 
             Randomize()
-            Soundnummer = Zufallszahl.Next(1, SoundEnde + 1)
+            Soundnummer = Zufall.Next(1, SoundEnde + 1)
             Playerfilename = System.Windows.Forms.Application.StartupPath & "\Sound\Ende\Ende" & Soundnummer & ".wav"
             ' WaitToComplete blocks so the end sound finishes before the form closes.
             If Optionen.rb_Mit_Sound.Checked Then My.Computer.Audio.Play(Playerfilename, AudioPlayMode.WaitToComplete)
@@ -932,19 +932,19 @@ Public Class Mathetester
                 Dim Hoehe As Integer
                 Dim BreiteIcon As Integer
                 Dim HoeheIcon As Integer
-                Dim Zufallszahl As New Random
+                Dim Zufall As New Random
                 Dim Altes As Image = PictureBox2.Image
                 If Richtig = True Then
-                    Soundnummer = Zufallszahl.Next(1, SoundRichtig + 1)
+                    Soundnummer = Zufall.Next(1, SoundRichtig + 1)
                     Playerfilename = System.Windows.Forms.Application.StartupPath & "\Sound\Richtig\Richtig" + Soundnummer.ToString + ".wav"
-                    Bildnummer = Zufallszahl.Next(1, BildRichtig + 1)
+                    Bildnummer = Zufall.Next(1, BildRichtig + 1)
                     PictureBox2.Image = Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "/Icon/Richtig/froehlich" + Bildnummer.ToString + ".gif")
                     Richtige = Richtige + 1
 
                 Else
-                    Soundnummer = Zufallszahl.Next(1, SoundFalsch + 1)
+                    Soundnummer = Zufall.Next(1, SoundFalsch + 1)
                     Playerfilename = System.Windows.Forms.Application.StartupPath & "\Sound\Falsch\falsch" + Soundnummer.ToString + ".wav"
-                    Bildnummer = Zufallszahl.Next(1, BildFalsch + 1)
+                    Bildnummer = Zufall.Next(1, BildFalsch + 1)
                     PictureBox2.Image = Bitmap.FromFile(System.Windows.Forms.Application.StartupPath & "/Icon/Falsch/traurig" + Bildnummer.ToString + ".gif")
                 End If
                 ' The last answer's face is let go once the new one stands, as it may still be animated.

@@ -65,7 +65,7 @@ Partial Class Optionen
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         Me.rb_ohne_Sound = New System.Windows.Forms.RadioButton
         Me.rb_Mit_Sound = New System.Windows.Forms.RadioButton
-        Me.btnEAZurück = New System.Windows.Forms.TabControl
+        Me.tcOptionen = New System.Windows.Forms.TabControl
         Me.btn_Update = New System.Windows.Forms.Button
         Me.TabPage4.SuspendLayout()
         CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -80,7 +80,7 @@ Partial Class Optionen
         CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox2.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.btnEAZurück.SuspendLayout()
+        Me.tcOptionen.SuspendLayout()
         Me.SuspendLayout()
         '
         'TabPage4
@@ -551,17 +551,17 @@ Partial Class Optionen
         Me.rb_Mit_Sound.Text = "Mit Sound"
         Me.rb_Mit_Sound.UseVisualStyleBackColor = True
         '
-        'btnEAZurück
+        'tcOptionen
         '
-        Me.btnEAZurück.Controls.Add(Me.TabPage1)
-        Me.btnEAZurück.Controls.Add(Me.TabPage2)
-        Me.btnEAZurück.Controls.Add(Me.TabPage3)
-        Me.btnEAZurück.Controls.Add(Me.TabPage4)
-        Me.btnEAZurück.Location = New System.Drawing.Point(2, 0)
-        Me.btnEAZurück.Name = "btnEAZurück"
-        Me.btnEAZurück.SelectedIndex = 0
-        Me.btnEAZurück.Size = New System.Drawing.Size(340, 264)
-        Me.btnEAZurück.TabIndex = 0
+        Me.tcOptionen.Controls.Add(Me.TabPage1)
+        Me.tcOptionen.Controls.Add(Me.TabPage2)
+        Me.tcOptionen.Controls.Add(Me.TabPage3)
+        Me.tcOptionen.Controls.Add(Me.TabPage4)
+        Me.tcOptionen.Location = New System.Drawing.Point(2, 0)
+        Me.tcOptionen.Name = "tcOptionen"
+        Me.tcOptionen.SelectedIndex = 0
+        Me.tcOptionen.Size = New System.Drawing.Size(340, 264)
+        Me.tcOptionen.TabIndex = 0
         '
         'btn_Update
         '
@@ -577,7 +577,7 @@ Partial Class Optionen
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(340, 263)
-        Me.Controls.Add(Me.btnEAZurück)
+        Me.Controls.Add(Me.tcOptionen)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
@@ -604,7 +604,7 @@ Partial Class Optionen
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.btnEAZurück.ResumeLayout(False)
+        Me.tcOptionen.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
@@ -646,7 +646,7 @@ Partial Class Optionen
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents rb_ohne_Sound As System.Windows.Forms.RadioButton
     Friend WithEvents rb_Mit_Sound As System.Windows.Forms.RadioButton
-    Friend WithEvents btnEAZurück As System.Windows.Forms.TabControl
+    Friend WithEvents tcOptionen As System.Windows.Forms.TabControl
     Friend WithEvents btnDatenbanklöschen As System.Windows.Forms.Button
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox

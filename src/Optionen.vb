@@ -208,10 +208,10 @@ Public Class Optionen
 
 
     Private Sub Optionen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim Logdatei As FileInfo
+        Dim LogdateiInfo As FileInfo
         If File.Exists(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\EventLog.log") = True Then
-            Logdatei = My.Computer.FileSystem.GetFileInfo(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\EventLog.log")
-            Label7.Text = Logdatei.Length / 1000
+            LogdateiInfo = My.Computer.FileSystem.GetFileInfo(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\EventLog.log")
+            Label7.Text = LogdateiInfo.Length / 1000
         Else
             Label7.Text = "0"
         End If

@@ -72,7 +72,7 @@ Public Class OptionenTests
     Public Sub Passwort_aendern_braucht_das_alte_und_die_gleiche_Wiederholung()
         P.Run(Sub() Programm.Forms.Login.TB1TableAdapter.Insert("Paul", "01.12.2026", "10:00:00", "50", "5", "10L+", "pw"))
         Optionen("Paul", Sub(o)
-                             o.btnEAZurück.SelectedTab = o.TabPage2
+                             o.tcOptionen.SelectedTab = o.TabPage2
                              For Each Eingabe In {({"falsch", "neu", "neu"}), ({"pw", "neu", "anders"})}
                                  o.tb_altes_Passwort.Text = Eingabe(0)
                                  o.tb_neues_Passwort.Text = Eingabe(1)
@@ -113,24 +113,24 @@ Public Class OptionenTests
         Passwort = "falsch"
         Datei = Path.Combine(Ablage, "Export.mdb")
         Optionen("Rita", Sub(o)
-                             o.btnEAZurück.SelectedTab = o.TabPage3
+                             o.tcOptionen.SelectedTab = o.TabPage3
                              o.btn_DB_exportieren.PerformClick()
                          End Sub)
         Assert.False(File.Exists(Datei))
         Passwort = "ADMIN_PASSWORD_PLACEHOLDER"
         Optionen("Rita", Sub(o)
                              Programm.Forms.Login.TB1TableAdapter.Insert("Rita", "01.12.2026", "10:00:00", "50", "5", "10L+", "pw")
-                             o.btnEAZurück.SelectedTab = o.TabPage3
+                             o.tcOptionen.SelectedTab = o.TabPage3
                              o.btn_DB_exportieren.PerformClick()
                              Datei = Path.Combine(Ablage, "Log.log")
                              o.btn_Log_speichern.PerformClick()
                              o.btn_Log_öffnen.PerformClick()
-                             o.btnEAZurück.SelectedTab = o.TabPage1
+                             o.tcOptionen.SelectedTab = o.TabPage1
                              Programm.Taste(o, "DoubleClick", EventArgs.Empty)
                              o.btnDatenbanklöschen.PerformClick()
                              Assert.Equal(0, Tabelle())
                              Datei = Path.Combine(Ablage, "Export.mdb")
-                             o.btnEAZurück.SelectedTab = o.TabPage3
+                             o.tcOptionen.SelectedTab = o.TabPage3
                              o.btn_DB_importieren.PerformClick()
                              Assert.Equal(1, Tabelle())
                          End Sub)
@@ -144,7 +144,7 @@ Public Class OptionenTests
         Dim Updater = Function() Process.GetProcessesByName("mono-sgen").Where(Function(p) File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("Updater.exe")).ToList()
         Dim Beendet As Boolean
         Optionen("Udo", Sub(o)
-                            o.btnEAZurück.SelectedTab = o.TabPage4
+                            o.tcOptionen.SelectedTab = o.TabPage4
                             o.btn_Update.PerformClick()
                             Beendet = Application.OpenForms.Count = 0
                         End Sub)

@@ -15,13 +15,11 @@ Public Class Auswertung
 
     Private Sub Auswertung_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Logdatei = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\EventLog.log"
-        Me.Text = ""
         Me.Text = " Level " + Mathetester.Level
 
         ' The normal overlay time is 6 s.
         Timer1.Interval = 6000
 
-        Prozent = 0
         Prozent = (Mathetester.Richtige / Mathetester.Aufgabenanzahl) * 100
         ' Kept as a string so that the same text is stored and compared when the place is looked
         ' up. Math.Round rounds halves to even. For example, 2 of 3 correct gives 66.666… and
@@ -32,10 +30,10 @@ Public Class Auswertung
         lblZeit.Text = Mathetester.lblZeit.Text
 
         '  Ergebnisse in TB1 speichern
-        Login.TB1TableAdapter.Insert(Mathetester.Namen, Strings.Left(Now.Date, 10), Strings.Left(Now.TimeOfDay.ToString, 8), ProzentRund, lblZeit.Text, Mathetester.Level.ToString, Mathetester.Passwort.ToString)
+        Login.TB1TableAdapter.Insert(Mathetester.Namen, Strings.Left(Now.Date, 10), Strings.Left(Now.TimeOfDay.ToString, 8), ProzentRund, lblZeit.Text, Mathetester.Level, Mathetester.Passwort)
 
         '   Liste laden
-        t = Login.TB1TableAdapter.GetDataByAlles_Sortiert_TYP(Mathetester.Level.ToString)
+        t = Login.TB1TableAdapter.GetDataByAlles_Sortiert_TYP(Mathetester.Level)
 
         '   letzten Listeneintrag überschreiben, sofern die Liste bereits 10 Einträge enthält
         If t.Rows.Count >= 11 And Not Mathetester.Beschissen Then
@@ -43,7 +41,7 @@ Public Class Auswertung
             ' ten before this insert. The row at index 10 is the eleventh and weakest after
             ' sorting. A cheater pushes no one out, as the cheater's entries are deleted below.
             t.Rows(10).Delete()
-            LogMessage("wurde " & t.Rows(10)(1, DataRowVersion.Original) & " aus der Liste " & Mathetester.Level.ToString & " verdrängt !", Logdatei)
+            LogMessage("wurde " & t.Rows(10)(1, DataRowVersion.Original) & " aus der Liste " & Mathetester.Level & " verdrängt !", Logdatei)
         End If
 
         ' Writes the deletion to the database. Below, the new entry's place is found by matching
@@ -53,7 +51,7 @@ Public Class Auswertung
 
         '                     erster Eintrag und alle 3 passen
         If t.Rows(0).Item(1) = Mathetester.Namen AndAlso t.Rows(0).Item(4) = ProzentRund AndAlso t.Rows(0).Item(5) = Mathetester.lblZeit.Text Then
-            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level.ToString & " auf den 1.Platz gesetzt !", Logdatei)
+            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level & " auf den 1.Platz gesetzt !", Logdatei)
             PBPlatz.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Bilder/1Platz.jpg")
             PBPokal.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Bilder/1Platz.gif")
             Mathetester.Playerfilename = Application.StartupPath + "\Sound\Plazierung.wav"
@@ -62,7 +60,7 @@ Public Class Auswertung
             InListe = True
             '                      2 
         ElseIf t.Rows(1).Item(1) = Mathetester.Namen AndAlso t.Rows(1).Item(4) = ProzentRund AndAlso t.Rows(1).Item(5) = Mathetester.lblZeit.Text Then
-            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level.ToString & " auf den 2.Platz gesetzt !", Logdatei)
+            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level & " auf den 2.Platz gesetzt !", Logdatei)
             PBPlatz.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Bilder/2Platz.jpg")
             PBPokal.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Bilder/2Platz.gif")
             Mathetester.Playerfilename = Application.StartupPath + "\Sound\Plazierung.wav"
@@ -71,7 +69,7 @@ Public Class Auswertung
             InListe = True
             '                    3
         ElseIf t.Rows(2).Item(1) = Mathetester.Namen AndAlso t.Rows(2).Item(4) = ProzentRund AndAlso t.Rows(2).Item(5) = Mathetester.lblZeit.Text Then
-            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level.ToString & " auf den 3.Platz gesetzt !", Logdatei)
+            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level & " auf den 3.Platz gesetzt !", Logdatei)
             PBPlatz.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Bilder/3Platz.jpg")
             PBPokal.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Bilder/3Platz.gif")
             Mathetester.Playerfilename = Application.StartupPath + "\Sound\Plazierung.wav"
@@ -81,31 +79,31 @@ Public Class Auswertung
             '                      4
         ElseIf t.Rows(3).Item(1) = Mathetester.Namen AndAlso t.Rows(3).Item(4) = ProzentRund AndAlso t.Rows(3).Item(5) = Mathetester.lblZeit.Text Then
             MsgBox("Gratulation 4. Platz !!", vbOKOnly + vbInformation)
-            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level.ToString & " auf den 4.Platz gesetzt !", Logdatei)
+            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level & " auf den 4.Platz gesetzt !", Logdatei)
             InListe = True
         ElseIf t.Rows(4).Item(1) = Mathetester.Namen AndAlso t.Rows(4).Item(4) = ProzentRund AndAlso t.Rows(4).Item(5) = Mathetester.lblZeit.Text Then
             MsgBox("Gratulation 5. Platz !!", vbOKOnly + vbInformation)
-            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level.ToString & " auf den 5.Platz gesetzt !", Logdatei)
+            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level & " auf den 5.Platz gesetzt !", Logdatei)
             InListe = True
         ElseIf t.Rows(5).Item(1) = Mathetester.Namen AndAlso t.Rows(5).Item(4) = ProzentRund AndAlso t.Rows(5).Item(5) = Mathetester.lblZeit.Text Then
             MsgBox("Gratulation 6. Platz !!", vbOKOnly + vbInformation)
-            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level.ToString & " auf den 6.Platz gesetzt !", Logdatei)
+            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level & " auf den 6.Platz gesetzt !", Logdatei)
             InListe = True
         ElseIf t.Rows(6).Item(1) = Mathetester.Namen AndAlso t.Rows(6).Item(4) = ProzentRund AndAlso t.Rows(6).Item(5) = Mathetester.lblZeit.Text Then
             MsgBox("Gratulation 7. Platz !!", vbOKOnly + vbInformation)
-            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level.ToString & " auf den 7.Platz gesetzt !", Logdatei)
+            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level & " auf den 7.Platz gesetzt !", Logdatei)
             InListe = True
         ElseIf t.Rows(7).Item(1) = Mathetester.Namen AndAlso t.Rows(7).Item(4) = ProzentRund AndAlso t.Rows(7).Item(5) = Mathetester.lblZeit.Text Then
             MsgBox("Gratulation 8. Platz !!", vbOKOnly + vbInformation)
-            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level.ToString & " auf den 8.Platz gesetzt !", Logdatei)
+            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level & " auf den 8.Platz gesetzt !", Logdatei)
             InListe = True
         ElseIf t.Rows(8).Item(1) = Mathetester.Namen AndAlso t.Rows(8).Item(4) = ProzentRund AndAlso t.Rows(8).Item(5) = Mathetester.lblZeit.Text Then
             MsgBox("Gratulation 9. Platz !!", vbOKOnly + vbInformation)
-            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level.ToString & " auf den 9.Platz gesetzt !", Logdatei)
+            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level & " auf den 9.Platz gesetzt !", Logdatei)
             InListe = True
         ElseIf t.Rows(9).Item(1) = Mathetester.Namen AndAlso t.Rows(9).Item(4) = ProzentRund AndAlso t.Rows(9).Item(5) = Mathetester.lblZeit.Text Then
             MsgBox("Gratulation 10. Platz !!", vbOKOnly + vbInformation)
-            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level.ToString & " auf den 10.Platz gesetzt !", Logdatei)
+            LogMessage("wurde " & Mathetester.Namen & " in der Liste " & Mathetester.Level & " auf den 10.Platz gesetzt !", Logdatei)
             InListe = True
         End If ' Rangfolge
 
@@ -117,7 +115,7 @@ Public Class Auswertung
         DGV.ResumeLayout()
         DGV.Refresh()
 
-        Login.TB1TableAdapter.FillBy3(t, Mathetester.Level.ToString)
+        Login.TB1TableAdapter.FillBy3(t, Mathetester.Level)
 
         DGV.DataSource = t
 

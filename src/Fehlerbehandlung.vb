@@ -9,8 +9,8 @@ Module Fehlerbehandlung
     End Sub
     Private Sub GeneralErrorHandler(ByVal sender As Object, ByVal e As ThreadExceptionEventArgs)
         sError = "Unerwarteter Anwendungsfehler: " & Chr(13) & Chr(10) & _
-            e.Exception.Message.ToString() & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
-            "Source: " & e.Exception.StackTrace.ToString() & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
+            e.Exception.Message & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
+            "Source: " & e.Exception.StackTrace & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
             "Bitte kontaktieren Sie den Hersteller"
         MsgBox(sError, MsgBoxStyle.Critical, "Fehler...")
         Mathetester.LogMessage(sError, Logdatei)

@@ -144,10 +144,9 @@ Public Class Login
 
     Private Sub Login_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Updater teil 
-        Dim Pfad As String = Application.StartupPath
         If My.Computer.FileSystem.FileExists(Application.StartupPath & "\DL_Updater.exe") = True Then
             Dim UpdaterVorhanden As String = Application.StartupPath & "\DL_Updater.exe"
-            File.Copy(UpdaterVorhanden, Pfad & "\Updater.exe", True)
+            File.Copy(UpdaterVorhanden, Application.StartupPath & "\Updater.exe", True)
             MsgBox("Neue Updater.exe übernommen !")
             File.Delete(UpdaterVorhanden)
         End If

@@ -821,7 +821,6 @@ Public Class Mathetester
         ' Enter must reach tbErgebnis_KeyUp during a round rather than pressing Start again.
         AcceptButton = Nothing
         Spielzaehler = Spielzaehler + 1
-        Level = ""
         If Positiv = True Then
             ' For example, 20 tasks, Mittel and "+x" with the box ticked give "20M+x nur Positiv".
             Level = Aufgabenanzahl & Schwierig & Rechenart & " nur Positiv"
@@ -908,8 +907,8 @@ Public Class Mathetester
                     ' Division is judged to one decimal, and the input is rounded the same way.
                     ' For example, 10:3 = 3.333 becomes 3.3, so an input of 3,33 counts as right.
                     ' Math.Round rounds halves to even, so 1:4 = 0.25 becomes 0.2.
-                    ErgebnisRund = CDbl(Math.Round(Ergebnis, 1))
-                    EingabeRund = CDbl(Math.Round(CDbl(tbErgebnis.Text), 1))
+                    ErgebnisRund = Math.Round(Ergebnis, 1)
+                    EingabeRund = Math.Round(CDbl(tbErgebnis.Text), 1)
                     If ErgebnisRund = EingabeRund Then Richtig = True
                 End If
                 If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
@@ -926,12 +925,6 @@ Public Class Mathetester
                     lblRichtig.Text = "i.O. = " & ErgebnisRund.ToString
 
                 End If
-                Dim CenteredForm As Integer
-                Dim CenteredForm1 As Integer
-                Dim Breite As Integer
-                Dim Hoehe As Integer
-                Dim BreiteIcon As Integer
-                Dim HoeheIcon As Integer
                 Dim Zufall As New Random
                 Dim Altes As Image = PictureBox2.Image
                 If Richtig = True Then
@@ -964,16 +957,10 @@ Public Class Mathetester
                 lblAufgabenzähler.Visible = False
                 PictureBox1.Visible = True
 
-                Breite = Me.Width
-                Hoehe = Me.Height
                 ' PictureBox2 is AutoSize, so its width is read only after the new image was
                 ' loaded above. For example, a form width of 1240 and an icon width of 100 give X
                 ' = 570.
-                BreiteIcon = PictureBox2.Width
-                HoeheIcon = PictureBox2.Height
-                CenteredForm = (Breite / 2) - (BreiteIcon / 2)
-                CenteredForm1 = PictureBox2.Location.Y
-                PictureBox2.Location = New Drawing.Point(CenteredForm, CenteredForm1)
+                PictureBox2.Location = New Drawing.Point((Me.Width / 2) - (PictureBox2.Width / 2), PictureBox2.Location.Y)
                 PictureBox2.Visible = True
                 If Richtig = False Then
                     lblRichtig.Visible = True

@@ -21,8 +21,6 @@ Public Class Optionen
     '                                                                                           
     Sub PWDB_schreiben()
         Try
-            Dim i As Integer
-            i = 0
             dad = New OleDb.OleDbDataAdapter("Select ID,Passwort from TB1 WHERE Name = ?", Login.con)
             dad.SelectCommand.Parameters.AddWithValue("?", If(Mathetester.Namen, ""))
             ds.Clear()
@@ -30,7 +28,7 @@ Public Class Optionen
             t = ds.Tables(0)
             Dim cb = New OleDb.OleDbCommandBuilder(dad)
             If t.Rows.Count > 0 Then
-                For i = 0 To t.Rows.Count - 1
+                For i As Integer = 0 To t.Rows.Count - 1
                     t.Rows(i)(1) = tb_Passwortwiederholung.Text
                 Next
                 dad.Update(ds, "PW")
@@ -221,7 +219,6 @@ Public Class Optionen
         BenutzerName = NameUndBenutzer.Substring(NameUndBenutzer.IndexOf("\") + 1)
         ' Under Mono the name has no "MACHINE\" part.
         RechnerName = If(NameUndBenutzer.Contains("\"), NameUndBenutzer.Substring(0, NameUndBenutzer.IndexOf("\")), My.Computer.Name)
-        NameUndBenutzer = Nothing
         Label14.Text = RechnerName
         Label15.Text = BenutzerName
     End Sub
@@ -230,13 +227,11 @@ Public Class Optionen
         PW.ShowDialog()
         If PW.PWOK = True Then
             If MsgBox("Wollen Sie wirklich die komplette Datenbank löschen ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + vbDefaultButton2, "Löschen") = MsgBoxResult.Yes Then
-                Dim i As Integer
-                i = 0
                 dad = New OleDb.OleDbDataAdapter("Select * from TB1", Login.con)
                 Dim cb = New OleDb.OleDbCommandBuilder(dad)
                 dad.Fill(ds1, "Del")
                 t = ds1.Tables(0)
-                For i = 0 To t.Rows.Count - 1
+                For i As Integer = 0 To t.Rows.Count - 1
                     t.Rows(i).Delete()
                 Next
                 dad.Update(ds1, "Del")

@@ -8,9 +8,9 @@ Module Fehlerbehandlung
         Application.Run(Login)
     End Sub
     Private Sub GeneralErrorHandler(ByVal sender As Object, ByVal e As ThreadExceptionEventArgs)
-        sError = "Unerwarteter Anwendungsfehler: " & Chr(13) & Chr(10) & _
-            e.Exception.Message & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
-            "Source: " & e.Exception.StackTrace & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
+        sError = "Unerwarteter Anwendungsfehler: " & vbCrLf & _
+            e.Exception.Message & vbCrLf & vbCrLf & _
+            "Source: " & e.Exception.StackTrace & vbCrLf & vbCrLf & _
             "Bitte kontaktieren Sie den Hersteller"
         MsgBox(sError, MsgBoxStyle.Critical, "Fehler...")
         Mathetester.LogMessage(sError, Logdatei)

@@ -480,11 +480,11 @@ Public Class Mathetester
 
 #Region "OnlyNumeric"
     ''' <summary>
-    ''' The result goes into e.Handled, so True means the key is blocked. Digits, Backspace (8),
+    ''' The result goes into e.Handled, so True means the key is blocked. Digits, Backspace,
     ''' comma, Enter and minus return False and get through.
     ''' </summary>
     Function OnlyNumeric(ByVal Key As String) As Boolean
-        If (Key >= 48 And Key <= 57) Or Key = 8 Or Key = Asc(",") Or Key = Asc(Chr(13)) Or Key = Asc("-") Then
+        If (Key >= Asc("0") And Key <= Asc("9")) Or Key = Asc(vbBack) Or Key = Asc(",") Or Key = Asc(vbCr) Or Key = Asc("-") Then
             OnlyNumeric = False
         Else
             OnlyNumeric = True
